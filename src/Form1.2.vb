@@ -233,6 +233,11 @@ Partial Public Class Form1
                 Timer1.Interval = 2000
                 Timer3.Interval = 70
 
+                '余白・応答色
+                btnOffset = 0.05
+                formOffset = 0.05
+                offset_backCol_Answer = 0.5
+
                 ' Ａｖｉ保存時間初期非表示
                 nudTimeAVI.Visible = False
                 lblNudTimeAVI.Visible = False

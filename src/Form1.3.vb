@@ -14,11 +14,11 @@ Partial Public Class Form1
             ' A button press during screensaver keeps screensaver set and only adds exe_Btn. The
             ' Finally block in setgbxSetBtn can then clear exe_Btn and return to the screensaver.
             ' Any other request replaces the whole mode.
-            If _exeMode.screenSaver And exeModeNew.exe_Btn Then
-                _exeMode.exe_Btn = True
+            If currentExeMode.screenSaver And exeModeNew.exe_Btn Then
+                currentExeMode.exe_Btn = True
 
             Else
-                _exeMode = exeModeNew
+                currentExeMode = exeModeNew
 
             End If
 
@@ -68,7 +68,7 @@ Partial Public Class Form1
             ' Branch order decides the screen. With screensaver and exe_Btn both set, the
             ' screensaver branch is skipped and the exe_Btn branch shows the buttons full screen.
             ' setting_Btn_text is tested before exe_Btn and setting_Btn.
-            If _exeMode.exe_Main Then
+            If currentExeMode.exe_Main Then
                 Timer1.Stop()
                 Timer3.Stop()
                 '通常メッセージ再生実行中
@@ -92,7 +92,7 @@ Partial Public Class Form1
 
                 outLog(path:=pathLog, str:="メイン画面")
 
-            ElseIf _exeMode.screenSaver And Not _exeMode.exe_Btn Then
+            ElseIf currentExeMode.screenSaver And Not currentExeMode.exe_Btn Then
                 ' Timer1 and Timer3 run only in the screensaver view; every other branch stops
                 ' them.
                 Timer1.Start()
@@ -120,7 +120,7 @@ Partial Public Class Form1
 
                 outLog(path:=pathLog, str:="スクリーンセーバー")
 
-            ElseIf _exeMode.setting_Btn_text Then
+            ElseIf currentExeMode.setting_Btn_text Then
                 Timer1.Stop()
                 Timer3.Stop()
                 'ボタン表示中
@@ -142,7 +142,7 @@ Partial Public Class Form1
                 outLog(path:=pathLog, str:="個別ボタン設定")
 
 
-            ElseIf _exeMode.exe_Btn Then
+            ElseIf currentExeMode.exe_Btn Then
                 Timer1.Stop()
                 Timer3.Stop()
                 'ボタン表示中
@@ -171,7 +171,7 @@ Partial Public Class Form1
 
                 outLog(pathLog, str:="ボタンメニュー画面")
 
-            ElseIf _exeMode.setting_Btn Then
+            ElseIf currentExeMode.setting_Btn Then
                 Timer1.Stop()
                 Timer3.Stop()
                 'ボタン表示中
@@ -200,7 +200,7 @@ Partial Public Class Form1
 
                 outLog(pathLog, str:="ボタン設定画面")
 
-            ElseIf _exeMode.settingMain Then
+            ElseIf currentExeMode.settingMain Then
                 Timer1.Stop()
                 Timer3.Stop()
 
@@ -742,8 +742,8 @@ Partial Public Class Form1
         ' call inside this method, such as the Click that follows the MouseDown of the same press.
         ' The flag is cleared in Finally, which also runs on the Exit Sub after a failed license
         ' check.
-        If _exeMode.busy = True Then Exit Sub
-        _exeMode.busy = True
+        If currentExeMode.busy = True Then Exit Sub
+        currentExeMode.busy = True
 
         Dim jikanStart As System.DateTime = Now
         Dim ansSec As Int16
@@ -781,7 +781,7 @@ Partial Public Class Form1
 
 
 
-            If _exeMode.setting_Btn Then
+            If currentExeMode.setting_Btn Then
 
                 Me.gbxSetBtnText.Text = "ボタンNo." & btnNo.ToString
 
@@ -816,13 +816,13 @@ Partial Public Class Form1
                 Me.lbxSoundAnswer.SetSelected(infoBtn(btnNo).sound, True)
                 Me.tbxMail_ToAddress_btn.Text = infoBtn(btnNo).mailAddress
 
-                ' Opens the per-button text panel. This replaces _exeMode, so setting_Btn is no
+                ' Opens the per-button text panel. This replaces currentExeMode, so setting_Btn is no
                 ' longer set until btnEntry returns to it.
                 Dim exe As New ExeMode
                 exe.setting_Btn_text = True
                 setLocationGbx(exe)
 
-            ElseIf _exeMode.exe_Btn Then
+            ElseIf currentExeMode.exe_Btn Then
 
                 'ライセンスチェック
 
@@ -887,12 +887,12 @@ Partial Public Class Form1
 
             ' A press made from the screensaver ends by clearing exe_Btn and laying out the
             ' screensaver again.
-            If _exeMode.screenSaver Then
-                _exeMode.screenSaver = True
-                _exeMode.exe_Btn = False
-                setLocationGbx(_exeMode)
+            If currentExeMode.screenSaver Then
+                currentExeMode.screenSaver = True
+                currentExeMode.exe_Btn = False
+                setLocationGbx(currentExeMode)
             End If
-            _exeMode.busy = False
+            currentExeMode.busy = False
 
         End Try
 

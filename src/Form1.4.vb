@@ -6,8 +6,6 @@ Partial Public Class Form1
 
     'ローカル変数
 
-    Private Const password_Conf As String = "YOUR_CONFIG_PASSWORD"
-
     Public Sub answerBtn(ByVal btnNo As Short)
 
 

@@ -8,10 +8,6 @@ Imports AForge.Video.DirectShow
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public exeMode As ExeMode
-
-    Const password_Conf As String = "CHANGE_ME_LICENSE_PASSWORD"
-
 #Region "カメラ"
     Public Sub getCameraInfo()
 
@@ -178,14 +174,14 @@ Partial Public Class Form1
 
         If btnSingleShot.Text = "タイマー撮影テスト" Then
             btnSingleShot.Text = "タイマー撮影中"
-            exeMode.test = True
+            currentExeMode.test = True
             ' The value is in seconds, e.g. 5 gives 5000 ms. Timer.Interval rejects 0, which is
             ' why the label turns red at 0.
             Timer2.Interval = CInt(nudIntervalCam.Value * 1000)
             Timer2.Start()
         Else
             btnSingleShot.Text = "タイマー撮影テスト"
-            exeMode.test = False
+            currentExeMode.test = False
             Timer2.Stop()
         End If
     End Sub

@@ -8,11 +8,10 @@ Partial Public Class Form1
 #Region " 構造体宣言 "
     Public infoFTP As FtpSettings    'FTP用
     ''' <summary>
-    ''' Like infoBtn, imgList, infoColor and listFont, this unsized array is Nothing until assigned.
-    ''' Fill it before indexing.
+    ''' One entry for each of the six sizes that Form1_Load puts into lbxMailImgSize.
     ''' </summary>
-    Private imgSize() As ImageSize    'フォーム用
-    Public infoBtn() As ButtonInfo    'ボタン用
+    Private imgSize(5) As ImageSize    'フォーム用
+    Public infoBtn(NUM_BTN - 1) As ButtonInfo    'ボタン用
     ''' <summary>
     ''' Taken when the buttons are generated so the earlier state can be put back. Keep it in step
     ''' with infoBtn_Size.
@@ -80,7 +79,7 @@ Partial Public Class Form1
     Private btnMenu() As Button 'ボタンを配列で定義
 
     Private pathLog As String    'ログファイルの出力フォルダ
-    Private _license As License
+    Private _license As New License
     ''' <summary>
     ''' Dim at class level makes this Private.
     ''' </summary>

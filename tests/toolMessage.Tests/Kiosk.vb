@@ -1,0 +1,75 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>A temporary working folder with the palette and one screensaver picture, the form
+''' started in it, its message boxes closed and kept, and local servers stopped at the end.</summary>
+Public Class Kiosk
+    Implements IDisposable
+
+    Public ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "tm" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Messages As New List(Of String)
+    Public Form As toolMessage.Form1
+    Private ReadOnly servers As New List(Of Process)
+    Private ReadOnly oldDir As String = Directory.GetCurrentDirectory()
+    Private WithEvents closer As New Timer With {.Interval = 100}
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(Dir, "ScreenSaver"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Color_j.col"), Path.Combine(Dir, "Color_j.col"))
+        Using bmp As New Bitmap(320, 240)
+            bmp.Save(Path.Combine(Dir, "ScreenSaver", "a.jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        Directory.SetCurrentDirectory(Dir)
+        closer.Start()
+    End Sub
+
+    Public Function Start() As toolMessage.Form1
+        Form = New toolMessage.Form1
+        Form.Show()
+        Application.DoEvents()
+        Return Form
+    End Function
+
+    Private Sub closer_Tick(sender As Object, e As EventArgs) Handles closer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f IsNot Form AndAlso f.Visible Then
+                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Public Shared Function FreePort() As Integer
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        FreePort = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+    End Function
+
+    ''' <summary>Starts a Python server module on 127.0.0.1 and waits until its port answers.</summary>
+    Public Sub Server(args As String, port As Integer)
+        servers.Add(Process.Start(New ProcessStartInfo("/usr/bin/python3", args) With {.UseShellExecute = False}))
+        For i As Integer = 1 To 100
+            Try
+                Using c As New TcpClient("127.0.0.1", port)
+                End Using
+                Return
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Form IsNot Nothing AndAlso Not Form.IsDisposed Then Form.Close()
+        closer.Stop()
+        For Each p As Process In servers
+            p.Kill()
+        Next
+        Directory.SetCurrentDirectory(oldDir)
+    End Sub
+End Class

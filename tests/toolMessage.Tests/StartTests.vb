@@ -1,0 +1,87 @@
+''' <summary>Build, start and the jobs behind the start: issue 2.</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartShowsMainMenuBehindLicenceAndKeepsSettings()
+        Using k As New Kiosk
+            Dim f As toolMessage.Form1 = k.Start()
+            Assert.Contains("Ver.1.10", f.gbxMain.Text)
+            Assert.Equal(8, f.lbxFontColor.Items.Count)
+            Assert.Equal("赤", f.lbxBtnBackCol.Items(0))
+            Assert.Contains("ライセンスファイル　エラー", k.Messages)
+            Assert.False(f.btnExeScreenSaver.Enabled Or f.btnExeBtnMatrix.Enabled Or f.btnSetting.Enabled)
+
+            f.infoBtn(0).txt_Btn = "受付"
+            f.Close()
+            Assert.True(File.Exists(Path.Combine(k.Dir, "tm.conf")))
+            Assert.Equal("受付", k.Start().infoBtn(0).txt_Btn)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScreenSaverShowsPictureAndTelop()
+        Using k As New Kiosk
+            Dim f As toolMessage.Form1 = k.Start()
+            f.tbxTelop.Text = "ようこそ"
+            f.lbxFontColor.SelectedIndex = 2
+            f.setLocationGbx(New toolMessage.Form1.ExeMode With {.screenSaver = True})
+
+            Assert.True(f.pbxImg.Visible)
+            Assert.Equal(New Size(320, 240), f.pbxImg.Image.Size)
+            Assert.Equal("ようこそ", f.lblTelp.Text)
+            Assert.Equal(Color.FromArgb(0, 0, 255), f.lblTelp.ForeColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MailDeliversSubjectBodyAndPicture()
+        Using k As New Kiosk
+            Dim port As Integer = Kiosk.FreePort()
+            Dim box As String = Path.Combine(k.Dir, "mbox")
+            k.Server("-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & box, port)
+            Dim f As toolMessage.Form1 = k.Start()
+            f.tbxMail_SMTP.Text = "127.0.0.1"
+            f.nudMailPort.Value = port
+            f.tbxMail_FromAddress.Text = "kiosk@example.com"
+            f.tbxMail_ToAddress.Text = "staff@example.com"
+            f.tbxMailTitle.Text = "Visitor"
+            Dim success, sent As Boolean
+
+            f.exe_Mail_FTP_Dell("Reception", True, False, success, sent)
+            Assert.True(success And sent)
+            Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(box, "new")).Single())
+            Assert.Contains("Subject: Visitor", mail)
+            Assert.Contains("Reception", mail)
+            Assert.Contains("image/jpeg", mail)
+
+            f.nudMailPort.Value = Kiosk.FreePort()
+            f.exe_Mail_FTP_Dell("Reception", True, False, success, sent)
+            Assert.False(success)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FtpUploadsPictureAndOldestMailPicturesGo()
+        Using k As New Kiosk
+            Dim port As Integer = Kiosk.FreePort()
+            Dim root As String = Directory.CreateDirectory(Path.Combine(k.Dir, "ftp", "up")).Parent.FullName
+            k.Server("-m pyftpdlib -i 127.0.0.1 -p " & port & " -w -d " & root & " -u user -P pass", port)
+            Dim f As toolMessage.Form1 = k.Start()
+            For i As Integer = 1 To 3
+                File.WriteAllText(Path.Combine(k.Dir, "mail", "old" & i & ".jpg"), "x")
+                File.SetLastWriteTime(Path.Combine(k.Dir, "mail", "old" & i & ".jpg"), Now.AddDays(-i))
+            Next
+            f.nudSaveMAilJpegNum.Value = 2
+            f.tbxAddress_FTP.Text = "127.0.0.1:" & port
+            f.tbxUserName_FTP.Text = "user"
+            f.tbxPassWord_FTP.Text = "pass"
+            f.tbxSaverFolder.Text = "up"
+            Dim success, sent As Boolean
+
+            f.exe_Mail_FTP_Dell("x", False, True, success, sent)
+            Assert.True(success)
+            Dim uploaded As String = Path.GetFileName(Directory.GetFiles(Path.Combine(root, "up")).Single())
+            Assert.Equal({uploaded, "old1.jpg"}, Directory.GetFiles(Path.Combine(k.Dir, "mail")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
+        End Using
+    End Sub
+End Class
