@@ -38,9 +38,7 @@ Partial Public Class Form1
         lblTelp.AutoSize = True
         lblTelp.Text = tbxTelop.Text
         lblTelp.Font = New Font(listFont(lbxFont.SelectedIndex), nudFontSize.Value, style(lbxStyle.SelectedIndex))
-        lblTelp.ForeColor = Color.FromArgb(infoColor(lbxFontColor.SelectedIndex).RGB.R,
-                                           infoColor(lbxFontColor.SelectedIndex).RGB.G,
-                                           infoColor(lbxFontColor.SelectedIndex).RGB.B)
+        lblTelp.ForeColor = paletteColor(lbxFontColor.SelectedIndex, 1)
         lblTelp.Location = New Point(Me.Width, intRnd(0, Me.Height - lblTelp.Height))
         lblTelp.Visible = True
         lblTelp.BringToFront()
@@ -58,6 +56,11 @@ Partial Public Class Form1
             Me.BackColor = Color.FromArgb(nudMenuBackR.Value, nudMenuBackG.Value, nudMenuBackB.Value)
         End If
     End Sub
+
+    ''' <summary>パレットの色  (factor 0.5 で応答色)</summary>
+    Private Function paletteColor(ByVal index As Integer, ByVal factor As Single) As Color
+        Return Color.FromArgb(infoColor(index).RGB.R * factor, infoColor(index).RGB.G * factor, infoColor(index).RGB.B * factor)
+    End Function
 
     ''' <summary>min 以上 max 以下の乱数</summary>
     Public Function intRnd(ByVal min As Integer, ByVal max As Integer) As Integer

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.ComponentModel
+Imports System.Net
 Imports System.Net.Mail
 Imports AForge.Video
 Imports AForge.Video.DirectShow
@@ -211,6 +212,43 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub btnSetting_Click(sender As Object, e As EventArgs) Handles btnSetting.Click
+        ' A password never set (Nothing) matches an empty box.
+        If tbxPassWord.Text = passWord_Setting Then
+            Dim em As ExeMode
+            em.settingMain = True
+            setLocationGbx(em)
+        Else
+            MsgBox("パスワードが違います。", MsgBoxStyle.OkOnly, "警告")
+        End If
+    End Sub
+
+    Private Sub btnSettingEnd_Click(sender As Object, e As EventArgs) Handles btnSettingEnd.Click
+        Dim em As ExeMode
+        em.exe_Main = True
+        setLocationGbx(em)
+    End Sub
+
+    Private Sub btnEndMain_Click(sender As Object, e As EventArgs) Handles btnEndMain.Click
+        ' Form1_Closing saves tm.conf and logs the stop.
+        Me.Close()
+    End Sub
+
+    Private Sub btnExeScreenSaver_Click(sender As Object, e As EventArgs) Handles btnExeScreenSaver.Click
+        Dim em As ExeMode
+        em.screenSaver = True
+        setLocationGbx(em)
+    End Sub
+
+    Private Sub btnExeBtnMatrix_Click(sender As Object, e As EventArgs) Handles btnExeBtnMatrix.Click
+        setBtnLocation(nudBtnMatricesX.Value, nudBtnMatricesY.Value)
+        infoBtn_Size = New Size(btnAria.size.Width * (1 - btnOffset * 2), btnAria.size.Height * (1 - btnOffset * 2))
+
+        Dim em As ExeMode
+        em.exe_Btn = True
+        setLocationGbx(em)
+    End Sub
+
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click
         MsgBox(_license.SoftWareName + vbCrLf + "Ver." + _license.Ver + vbCrLf + _license.CopyLight, MsgBoxStyle.OkOnly, "")
     End Sub
@@ -248,8 +286,21 @@ Partial Public Class Form1
 
 #Region "ボタン設定画面"
 
-    Private Sub lbxSoundAnswer_SelectedIndexChanged(sender As Object, e As EventArgs)
-        infoBtn(btnNo).sound = CShort(lbxSoundAnswer.SelectedIndex)
+    Private Sub lbxSoundAnswer_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbxSoundAnswer.SelectedIndexChanged
+        ' Only while a button's panel is open: loading tm.conf also selects an item.
+        If currentExeMode.setting_Btn_text Then infoBtn(btnNo).sound = CShort(lbxSoundAnswer.SelectedIndex)
+    End Sub
+
+    Private Sub lbxBtnTextCol_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbxBtnTextCol.SelectedIndexChanged
+        If lbxBtnTextCol.SelectedIndex < 0 Then Return
+        tbxTxt_Btn.ForeColor = paletteColor(lbxBtnTextCol.SelectedIndex, 1)
+        tbxText_Answer.ForeColor = tbxTxt_Btn.ForeColor
+    End Sub
+
+    Private Sub lbxBtnBackCol_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbxBtnBackCol.SelectedIndexChanged
+        If lbxBtnBackCol.SelectedIndex < 0 Then Return
+        tbxTxt_Btn.BackColor = paletteColor(lbxBtnBackCol.SelectedIndex, 1)
+        tbxText_Answer.BackColor = paletteColor(lbxBtnBackCol.SelectedIndex, offset_backCol_Answer)
     End Sub
 
     Private Sub btnLoadInfoBtn_Click(sender As Object, e As EventArgs) Handles btnLoadInfoBtn.Click
@@ -382,6 +433,67 @@ Partial Public Class Form1
         saveData(fp, ans)
 
 
+    End Sub
+
+    Private Sub lbxFontColor_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbxFontColor.SelectedIndexChanged
+        If lbxFontColor.SelectedIndex < 0 Then Return
+        lblFontColor.BackColor = paletteColor(lbxFontColor.SelectedIndex, 1)
+    End Sub
+
+    Private Sub btnMailSend_Click(sender As Object, e As EventArgs) Handles btnMailSend.Click
+        Dim success As Boolean
+        Dim sentComplete As Boolean
+        lblMes_mail.Text = "送信中"
+        Application.DoEvents()
+
+        exe_Mail_FTP_Dell("Mail送信テスト", True, False, success, sentComplete)
+
+        If success Then
+            lblMes_mail.Text = "送信しました：" & tbxMail_ToAddress.Text
+        Else
+            lblMes_mail.Text = "送信に失敗しました"
+        End If
+    End Sub
+
+    Private Sub btnSendFTP_Click(sender As Object, e As EventArgs) Handles btnSendFTP.Click
+        Dim success As Boolean
+        Dim sentComplete As Boolean
+        ' lblMes_FTP tells the outcome.
+        exe_Mail_FTP_Dell("FTP送信テスト", False, True, success, sentComplete)
+    End Sub
+
+    'サーバー側のフォルダー確認
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Try
+            Using res As WebResponse = ftpRequest("", WebRequestMethods.Ftp.ListDirectory).GetResponse(),
+                  sr As New StreamReader(res.GetResponseStream())
+                Dim names As String = sr.ReadToEnd()
+                lblMes_FTP.Text = "フォルダー確認：" & tbxSaverFolder.Text
+                MsgBox(names, MsgBoxStyle.OkOnly, tbxSaverFolder.Text)
+            End Using
+        Catch ex As Exception
+            lblMes_FTP.Text = "フォルダー確認失敗：" & ex.Message
+        End Try
+    End Sub
+
+    'タイマー撮影テスト
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+        Try
+            Dim name As String = saveCamImage(Directory.GetCurrentDirectory & "\img", nudSaveJpegNum.Value, Size.Empty)
+            If name = "" Then
+                lblMes_cam.Text = "画像がありません"
+                Return
+            End If
+            lblMes_cam.Text = name
+
+            If rbtnTimer_ImgMail.Checked Then
+                Dim success As Boolean
+                Dim sentComplete As Boolean
+                exe_Mail_FTP_Dell(name, True, False, success, sentComplete)
+            End If
+        Catch ex As Exception
+            lblMes_cam.Text = "撮影失敗：" & ex.Message
+        End Try
     End Sub
 
 #End Region

@@ -43,6 +43,12 @@ Public Class Kiosk
         Next
     End Sub
 
+    ''' <summary>Raises an event through the control's own On… method, as a user's action does,
+    ''' also on a button that loadNG disabled.</summary>
+    Public Shared Sub Raise(target As Object, onMethod As String, Optional e As EventArgs = Nothing)
+        target.GetType().GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {If(e, EventArgs.Empty)})
+    End Sub
+
     Public Shared Function FreePort() As Integer
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()

@@ -1,0 +1,155 @@
+Imports toolMessage
+
+''' <summary>The controls of the main menu and the settings screen: issue 3.</summary>
+Public Class ControlTests
+
+    <Fact>
+    Public Sub SettingsOpenOnlyWithPasswordAndEndReturnsToMenu()
+        Using k As New Kiosk
+            Dim f As Form1 = k.Start()
+            f.passWord_Setting = "1234"
+            f.tbxPassWord.Text = "9"
+            Kiosk.Raise(f.btnSetting, "OnClick")
+            Assert.True(f.currentExeMode.exe_Main)
+            Assert.Contains("パスワードが違います。", k.Messages)
+
+            f.tbxPassWord.Text = "1234"
+            Kiosk.Raise(f.btnSetting, "OnClick")
+            Assert.True(f.currentExeMode.settingMain)
+
+            Kiosk.Raise(f.btnSettingEnd, "OnClick")
+            Assert.True(f.currentExeMode.exe_Main)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EndClosesFormAndWritesSettings()
+        Using k As New Kiosk
+            Dim f As Form1 = k.Start()
+            Kiosk.Raise(f.btnEndMain, "OnClick")
+            Assert.True(f.IsDisposed)
+            Assert.True(File.Exists(Path.Combine(k.Dir, "tm.conf")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScreenSaverClickShowsButtons()
+        Using k As New Kiosk
+            Dim f As Form1 = k.Start()
+            Kiosk.Raise(f.btnExeScreenSaver, "OnClick")
+            Assert.True(f.currentExeMode.screenSaver)
+            Assert.NotNull(f.pbxImg.Image)
+
+            Kiosk.Raise(f.pbxImg, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            Assert.True(f.currentExeMode.exe_Btn)
+            Assert.True(f.btnNo1.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ButtonMenuShowsGridAndAnswerShade()
+        Using k As New Kiosk
+            Dim f As Form1 = k.Start()
+            f.nudBtnMatricesX.Value = 3
+            f.nudBtnMatricesY.Value = 2
+            Kiosk.Raise(f.btnExeBtnMatrix, "OnClick")
+            Dim shown As Button() = {f.btnNo1, f.btnNo2, f.btnNo3, f.btnNo4, f.btnNo5, f.btnNo6}
+            Assert.All(shown, Sub(b) Assert.True(b.Visible))
+            Assert.False(f.btnNo7.Visible)
+            Assert.Equal(f.infoBtn(5).txt_Btn, f.btnNo6.Text)
+            Assert.True(f.btnNo1.Left > 0 And f.btnNo4.Left > f.btnNo1.Right)
+
+            f.DispBtn(True, False, True)
+            Assert.Equal(f.infoBtn(5).txt_Answer, f.btnNo6.Text)
+            Assert.Equal(Color.FromArgb(128, 0, 0), f.btnNo6.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MailTestTellsSentOrFailed()
+        Using k As New Kiosk
+            Dim port As Integer = Kiosk.FreePort()
+            k.Server("-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & Path.Combine(k.Dir, "mbox"), port)
+            Dim f As Form1 = k.Start()
+            f.tbxMail_SMTP.Text = "127.0.0.1"
+            f.nudMailPort.Value = port
+            f.tbxMail_FromAddress.Text = "kiosk@example.com"
+            f.tbxMail_ToAddress.Text = "staff@example.com"
+            Kiosk.Raise(f.btnMailSend, "OnClick")
+            Assert.Contains("staff@example.com", f.lblMes_mail.Text)
+            Assert.Contains("To: staff@example.com", File.ReadAllText(Directory.GetFiles(Path.Combine(k.Dir, "mbox", "new")).Single()))
+
+            f.nudMailPort.Value = Kiosk.FreePort()
+            Kiosk.Raise(f.btnMailSend, "OnClick")
+            Assert.Equal("送信に失敗しました", f.lblMes_mail.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FtpTestUploadsAndFolderListShowsIt()
+        Using k As New Kiosk
+            Dim port As Integer = Kiosk.FreePort()
+            Dim root As String = Directory.CreateDirectory(Path.Combine(k.Dir, "ftp", "up")).Parent.FullName
+            k.Server("-m pyftpdlib -i 127.0.0.1 -p " & port & " -w -d " & root & " -u user -P pass", port)
+            Dim f As Form1 = k.Start()
+            f.tbxAddress_FTP.Text = "127.0.0.1:" & port
+            f.tbxUserName_FTP.Text = "user"
+            f.tbxPassWord_FTP.Text = "pass"
+            f.tbxSaverFolder.Text = "up"
+            Kiosk.Raise(f.btnSendFTP, "OnClick")
+            Dim uploaded As String = Path.GetFileName(Directory.GetFiles(Path.Combine(root, "up")).Single())
+            Assert.Contains(uploaded, f.lblMes_FTP.Text)
+
+            Kiosk.Raise(f.Button1, "OnClick")
+            Assert.Contains(k.Messages, Function(m) m.Contains(uploaded))
+
+            f.tbxSaverFolder.Text = "missing"
+            Kiosk.Raise(f.Button1, "OnClick")
+            Assert.StartsWith("フォルダー確認失敗", f.lblMes_FTP.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimerShotSavesJpegAndKeepsNewest()
+        Using k As New Kiosk
+            Dim f As Form1 = k.Start()
+            For i As Integer = 1 To 3
+                File.WriteAllText(Path.Combine(k.Dir, "img", "old" & i & ".jpg"), "x")
+                File.SetLastWriteTime(Path.Combine(k.Dir, "img", "old" & i & ".jpg"), Now.AddDays(-i))
+            Next
+            f.nudSaveJpegNum.Value = 2
+            Kiosk.Raise(f.Timer2, "OnTick")
+            Assert.Equal({f.lblMes_cam.Text, "old1.jpg"}, Directory.GetFiles(Path.Combine(k.Dir, "img")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaletteChoiceIsShown()
+        Using k As New Kiosk
+            Dim f As Form1 = k.Start()
+            f.lbxFontColor.SelectedIndex = 2
+            Assert.Equal(Color.FromArgb(0, 0, 255), f.lblFontColor.BackColor)
+            f.lbxBtnTextCol.SelectedIndex = 3
+            Assert.Equal(Color.FromArgb(255, 255, 255), f.tbxText_Answer.ForeColor)
+            f.lbxBtnBackCol.SelectedIndex = 1
+            Assert.Equal(Color.FromArgb(0, 128, 0), f.tbxTxt_Btn.BackColor)
+            Assert.Equal(Color.FromArgb(0, 64, 0), f.tbxText_Answer.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChosenSoundIsSavedForThatButtonOnly()
+        Using k As New Kiosk
+            Dim f As Form1 = k.Start()
+            f.setLocationGbx(New Form1.ExeMode With {.setting_Btn = True})
+            Kiosk.Raise(f.btnNo4, "OnClick")
+            f.lbxSoundAnswer.SelectedIndex = 2
+            Kiosk.Raise(f.btnEntry, "OnClick")
+            f.Close()
+
+            f = k.Start()
+            Assert.Equal(2S, f.infoBtn(3).sound)
+            Assert.Equal(0S, f.infoBtn(0).sound)
+        End Using
+    End Sub
+End Class
