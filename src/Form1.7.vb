@@ -6,7 +6,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub BtnNo3Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNo3.Click
-        btnNo3_Click(sender, CType(e, MouseEventArgs))
+        btnNo3_Click(sender, TryCast(e, MouseEventArgs))
     End Sub
 
     ''' <summary>

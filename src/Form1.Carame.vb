@@ -253,7 +253,7 @@ Partial Public Class Form1
         MsgBox(_license.SoftWareName + vbCrLf + "Ver." + _license.Ver + vbCrLf + _license.CopyLight, MsgBoxStyle.OkOnly, "")
     End Sub
 
-    Private Sub btnNo3_Click(sender As Object, e As MouseEventArgs) Handles btnNo3.Click, btnNo3.MouseDown
+    Private Sub btnNo3_Click(sender As Object, e As MouseEventArgs) Handles btnNo3.MouseDown
 
     End Sub
 

@@ -142,13 +142,13 @@ Public Class ControlTests
         Using k As New Kiosk
             Dim f As Form1 = k.Start()
             f.setLocationGbx(New Form1.ExeMode With {.setting_Btn = True})
-            Kiosk.Raise(f.btnNo4, "OnClick")
+            Kiosk.Raise(f.btnNo3, "OnClick")
             f.lbxSoundAnswer.SelectedIndex = 2
             Kiosk.Raise(f.btnEntry, "OnClick")
             f.Close()
 
             f = k.Start()
-            Assert.Equal(2S, f.infoBtn(3).sound)
+            Assert.Equal(2S, f.infoBtn(2).sound)
             Assert.Equal(0S, f.infoBtn(0).sound)
         End Using
     End Sub
