@@ -33,7 +33,7 @@ Public Class ControlTests
     End Sub
 
     <Fact>
-    Public Sub ScreenSaverClickShowsButtons()
+    Public Sub ScreenSaverClickShowsButtonsAndPressMeetsLicence()
         Using k As New Kiosk
             Dim f As Form1 = k.Start()
             Kiosk.Raise(f.btnExeScreenSaver, "OnClick")
@@ -43,6 +43,10 @@ Public Class ControlTests
             Kiosk.Raise(f.pbxImg, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
             Assert.True(f.currentExeMode.exe_Btn)
             Assert.True(f.btnNo1.Visible)
+
+            Kiosk.Raise(f.btnNo1, "OnClick")
+            Assert.Contains(k.Messages, Function(m) m.StartsWith("試用回数を超えました。"))
+            Assert.True(f.currentExeMode.exe_Main)
         End Using
     End Sub
 
