@@ -72,16 +72,11 @@ Public Class ControlTests
     <Fact>
     Public Sub MailTestTellsSentOrFailed()
         Using k As New Kiosk
-            Dim port As Integer = Kiosk.FreePort()
-            k.Server("-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & Path.Combine(k.Dir, "mbox"), port)
-            Dim f As Form1 = k.Start()
-            f.tbxMail_SMTP.Text = "127.0.0.1"
-            f.nudMailPort.Value = port
-            f.tbxMail_FromAddress.Text = "kiosk@example.com"
-            f.tbxMail_ToAddress.Text = "staff@example.com"
+            Dim box As String = k.StartWithMail()
+            Dim f As Form1 = k.Form
             Kiosk.Raise(f.btnMailSend, "OnClick")
             Assert.Contains("staff@example.com", f.lblMes_mail.Text)
-            Assert.Contains("To: staff@example.com", File.ReadAllText(Directory.GetFiles(Path.Combine(k.Dir, "mbox", "new")).Single()))
+            Assert.Contains("To: staff@example.com", File.ReadAllText(Directory.GetFiles(box).Single()))
 
             f.nudMailPort.Value = Kiosk.FreePort()
             Kiosk.Raise(f.btnMailSend, "OnClick")
@@ -92,16 +87,10 @@ Public Class ControlTests
     <Fact>
     Public Sub FtpTestUploadsAndFolderListShowsIt()
         Using k As New Kiosk
-            Dim port As Integer = Kiosk.FreePort()
-            Dim root As String = Directory.CreateDirectory(Path.Combine(k.Dir, "ftp", "up")).Parent.FullName
-            k.Server("-m pyftpdlib -i 127.0.0.1 -p " & port & " -w -d " & root & " -u user -P pass", port)
-            Dim f As Form1 = k.Start()
-            f.tbxAddress_FTP.Text = "127.0.0.1:" & port
-            f.tbxUserName_FTP.Text = "user"
-            f.tbxPassWord_FTP.Text = "pass"
-            f.tbxSaverFolder.Text = "up"
+            Dim folder As String = k.StartWithFtp()
+            Dim f As Form1 = k.Form
             Kiosk.Raise(f.btnSendFTP, "OnClick")
-            Dim uploaded As String = Path.GetFileName(Directory.GetFiles(Path.Combine(root, "up")).Single())
+            Dim uploaded As String = Path.GetFileName(Directory.GetFiles(folder).Single())
             Assert.Contains(uploaded, f.lblMes_FTP.Text)
 
             Kiosk.Raise(f.Button1, "OnClick")
@@ -117,10 +106,7 @@ Public Class ControlTests
     Public Sub TimerShotSavesJpegAndKeepsNewest()
         Using k As New Kiosk
             Dim f As Form1 = k.Start()
-            For i As Integer = 1 To 3
-                File.WriteAllText(Path.Combine(k.Dir, "img", "old" & i & ".jpg"), "x")
-                File.SetLastWriteTime(Path.Combine(k.Dir, "img", "old" & i & ".jpg"), Now.AddDays(-i))
-            Next
+            k.OldJpegs("img")
             f.nudSaveJpegNum.Value = 2
             Kiosk.Raise(f.Timer2, "OnTick")
             Assert.Equal({f.lblMes_cam.Text, "old1.jpg"}, Directory.GetFiles(Path.Combine(k.Dir, "img")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))

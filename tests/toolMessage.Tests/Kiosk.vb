@@ -43,6 +43,42 @@ Public Class Kiosk
         Next
     End Sub
 
+    ''' <summary>Starts a local SMTP server and the form with its mail settings pointed at it;
+    ''' returns the folder where the mails land.</summary>
+    Public Function StartWithMail() As String
+        Dim port As Integer = FreePort()
+        Server("-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & Path.Combine(Dir, "mbox"), port)
+        Start()
+        Form.tbxMail_SMTP.Text = "127.0.0.1"
+        Form.nudMailPort.Value = port
+        Form.tbxMail_FromAddress.Text = "kiosk@example.com"
+        Form.tbxMail_ToAddress.Text = "staff@example.com"
+        Return Path.Combine(Dir, "mbox", "new")
+    End Function
+
+    ''' <summary>Starts a local FTP server and the form with its FTP settings pointed at it;
+    ''' returns the server folder that the settings name.</summary>
+    Public Function StartWithFtp() As String
+        Dim port As Integer = FreePort()
+        Dim root As String = Directory.CreateDirectory(Path.Combine(Dir, "ftp", "up")).Parent.FullName
+        Server("-m pyftpdlib -i 127.0.0.1 -p " & port & " -w -d " & root & " -u user -P pass", port)
+        Start()
+        Form.tbxAddress_FTP.Text = "127.0.0.1:" & port
+        Form.tbxUserName_FTP.Text = "user"
+        Form.tbxPassWord_FTP.Text = "pass"
+        Form.tbxSaverFolder.Text = "up"
+        Return Path.Combine(root, "up")
+    End Function
+
+    ''' <summary>Puts old1.jpg to old3.jpg, one to three days old, into a folder of the working
+    ''' folder.</summary>
+    Public Sub OldJpegs(folder As String)
+        For i As Integer = 1 To 3
+            File.WriteAllText(Path.Combine(Dir, folder, "old" & i & ".jpg"), "x")
+            File.SetLastWriteTime(Path.Combine(Dir, folder, "old" & i & ".jpg"), Now.AddDays(-i))
+        Next
+    End Sub
+
     ''' <summary>Raises an event through the control's own On… method, as a user's action does,
     ''' also on a button that loadNG disabled.</summary>
     Public Shared Sub Raise(target As Object, onMethod As String, Optional e As EventArgs = Nothing)
@@ -57,7 +93,7 @@ Public Class Kiosk
     End Function
 
     ''' <summary>Starts a Python server module on 127.0.0.1 and waits until its port answers.</summary>
-    Public Sub Server(args As String, port As Integer)
+    Private Sub Server(args As String, port As Integer)
         servers.Add(Process.Start(New ProcessStartInfo("/usr/bin/python3", args) With {.UseShellExecute = False}))
         For i As Integer = 1 To 100
             Try

@@ -36,20 +36,14 @@ Public Class StartTests
     <Fact>
     Public Sub MailDeliversSubjectBodyAndPicture()
         Using k As New Kiosk
-            Dim port As Integer = Kiosk.FreePort()
-            Dim box As String = Path.Combine(k.Dir, "mbox")
-            k.Server("-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & box, port)
-            Dim f As toolMessage.Form1 = k.Start()
-            f.tbxMail_SMTP.Text = "127.0.0.1"
-            f.nudMailPort.Value = port
-            f.tbxMail_FromAddress.Text = "kiosk@example.com"
-            f.tbxMail_ToAddress.Text = "staff@example.com"
+            Dim box As String = k.StartWithMail()
+            Dim f As toolMessage.Form1 = k.Form
             f.tbxMailTitle.Text = "Visitor"
             Dim success, sent As Boolean
 
             f.exe_Mail_FTP_Dell("Reception", True, False, success, sent)
             Assert.True(success And sent)
-            Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(box, "new")).Single())
+            Dim mail As String = File.ReadAllText(Directory.GetFiles(box).Single())
             Assert.Contains("Subject: Visitor", mail)
             Assert.Contains("Reception", mail)
             Assert.Contains("image/jpeg", mail)
@@ -63,24 +57,15 @@ Public Class StartTests
     <Fact>
     Public Sub FtpUploadsPictureAndOldestMailPicturesGo()
         Using k As New Kiosk
-            Dim port As Integer = Kiosk.FreePort()
-            Dim root As String = Directory.CreateDirectory(Path.Combine(k.Dir, "ftp", "up")).Parent.FullName
-            k.Server("-m pyftpdlib -i 127.0.0.1 -p " & port & " -w -d " & root & " -u user -P pass", port)
-            Dim f As toolMessage.Form1 = k.Start()
-            For i As Integer = 1 To 3
-                File.WriteAllText(Path.Combine(k.Dir, "mail", "old" & i & ".jpg"), "x")
-                File.SetLastWriteTime(Path.Combine(k.Dir, "mail", "old" & i & ".jpg"), Now.AddDays(-i))
-            Next
+            Dim folder As String = k.StartWithFtp()
+            Dim f As toolMessage.Form1 = k.Form
+            k.OldJpegs("mail")
             f.nudSaveMAilJpegNum.Value = 2
-            f.tbxAddress_FTP.Text = "127.0.0.1:" & port
-            f.tbxUserName_FTP.Text = "user"
-            f.tbxPassWord_FTP.Text = "pass"
-            f.tbxSaverFolder.Text = "up"
             Dim success, sent As Boolean
 
             f.exe_Mail_FTP_Dell("x", False, True, success, sent)
             Assert.True(success)
-            Dim uploaded As String = Path.GetFileName(Directory.GetFiles(Path.Combine(root, "up")).Single())
+            Dim uploaded As String = Path.GetFileName(Directory.GetFiles(folder).Single())
             Assert.Equal({uploaded, "old1.jpg"}, Directory.GetFiles(Path.Combine(k.Dir, "mail")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
         End Using
     End Sub
