@@ -262,6 +262,8 @@ Partial Public Class Form1
                 locationGbx.DispOff = New Point(scnWidth * 2, 0)
 
                 pbx_Back.Size = New Drawing.Size(scnWidth, scnHeigth)
+                pbx_Back.Location = locationGbx.DispOn
+                pbx_Back.SendToBack()
 
                 pbxImg1.Location = locationGbx.DispOff
                 pbxImg2.Location = locationGbx.DispOff

@@ -51,9 +51,12 @@ Partial Public Class Form1
     Private Sub setBackImg_Me()
         If rbtnMenuBackImg.Checked Then
             Me.BackgroundImage = Image.FromFile(infoMenu.pathBackImg)
+            pbx_Back.BackgroundImage = Me.BackgroundImage
         Else
             Me.BackgroundImage = Nothing
             Me.BackColor = Color.FromArgb(nudMenuBackR.Value, nudMenuBackG.Value, nudMenuBackB.Value)
+            pbx_Back.BackgroundImage = Nothing
+            pbx_Back.BackColor = Me.BackColor
         End If
     End Sub
 

@@ -16,6 +16,8 @@ Public Class ControlTests
             f.tbxPassWord.Text = "1234"
             Kiosk.Raise(f.btnSetting, "OnClick")
             Assert.True(f.currentExeMode.settingMain)
+            Dim centre As Point = f.PointToClient(f.btnSettingEnd.PointToScreen(New Point(f.btnSettingEnd.Width \ 2, f.btnSettingEnd.Height \ 2)))
+            Assert.Same(f.gbxSettingMain, f.GetChildAtPoint(centre))
 
             Kiosk.Raise(f.btnSettingEnd, "OnClick")
             Assert.True(f.currentExeMode.exe_Main)
@@ -56,7 +58,12 @@ Public Class ControlTests
             Dim f As Form1 = k.Start()
             f.nudBtnMatricesX.Value = 3
             f.nudBtnMatricesY.Value = 2
+            f.nudMenuBackR.Value = 10
+            f.nudMenuBackG.Value = 20
+            f.nudMenuBackB.Value = 30
             Kiosk.Raise(f.btnExeBtnMatrix, "OnClick")
+            Assert.Equal(Color.FromArgb(10, 20, 30), f.pbx_Back.BackColor)
+            Assert.Equal(Point.Empty, f.pbx_Back.Location)
             Dim shown As Button() = {f.btnNo1, f.btnNo2, f.btnNo3, f.btnNo4, f.btnNo5, f.btnNo6}
             Assert.All(shown, Sub(b) Assert.True(b.Visible))
             Assert.False(f.btnNo7.Visible)
