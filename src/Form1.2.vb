@@ -406,9 +406,9 @@ Partial Public Class Form1
                 lbxFont.Items.AddRange(listFont)
                 lbxFontBtn.Items.AddRange(listFont)
 
-                'デフォルト選択
-                lbxFont.SetSelected(101, True)
-                lbxFontBtn.SetSelected(101, True)
+                'デフォルト選択  (フォントが 102 未満なら最後のフォント)
+                lbxFont.SetSelected(Math.Min(101, listFont.Length - 1), True)
+                lbxFontBtn.SetSelected(Math.Min(101, listFont.Length - 1), True)
 
                 'フォントスタイル
                 lbxStyle.Items.Add("Nomal")
@@ -456,7 +456,7 @@ Partial Public Class Form1
                     cbxListCam.SelectedIndex = 0
 
                 Catch ex As Exception
-                    MsgBox(strCol, vbOKOnly, "警告")
+                    MsgBox("デバイスが存在していません。", vbOKOnly, "警告")
 
                     Call loadNG()
 

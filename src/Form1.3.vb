@@ -881,6 +881,9 @@ Partial Public Class Form1
 
         Catch ex As Exception
             Application.DoEvents()
+            ' A failed press does not leave the answer up.
+            btnMenu(btnNo).Text = infoBtn(btnNo).txt_Btn
+            btnMenu(btnNo).BackColor = infoBtn(btnNo).backCol
 
         Finally
             Application.DoEvents()

@@ -9,7 +9,7 @@ Partial Public Class Form1
     Public Sub answerBtn(ByVal btnNo As Short)
 
 
-        Dim ansingCol As Color
+        Dim ansingCol As Color = infoBtn(btnNo).backCol
         Dim ansCol As Color = Color.FromArgb(ansingCol.R / 2, ansingCol.G / 2, ansingCol.B / 2)
 
         Select Case infoBtn(btnNo).sound
@@ -167,7 +167,7 @@ Partial Public Class Form1
 
             str &= "tbxAddress_FTP," & tbxAddress_FTP.Text & vbCrLf
             str &= "tbxUserName_FTP," & tbxUserName_FTP.Text & vbCrLf
-            str &= "tbxPassWord_FTP," & tbxPassWord_FTP.Text & vbCrLf
+            str &= "tbxPassWord_FTP," & If(csv, tbxPassWord_FTP.Text, EncryptString(tbxPassWord_FTP.Text, password_Conf)) & vbCrLf
             str &= "tbxSaverFolder," & tbxSaverFolder.Text & vbCrLf
 
             str &= "rbtnFTP_ActiveMode," & rbtnFTP_ActiveMode.Checked & vbCrLf
@@ -186,7 +186,7 @@ Partial Public Class Form1
             End If
             str &= "tbxMailTitle," & sb.ToString & vbCrLf
             str &= "lbxMailImgSize," & lbxMailImgSize.SelectedIndex & vbCrLf
-            str &= "tbxMailPassWord," & tbxMailPassWord.Text & vbCrLf
+            str &= "tbxMailPassWord," & If(csv, tbxMailPassWord.Text, EncryptString(tbxMailPassWord.Text, password_Conf)) & vbCrLf
             str &= "nudMailPort," & nudMailPort.Value & vbCrLf
             str &= "tbxMail_SMTP," & tbxMail_SMTP.Text & vbCrLf
             str &= "cbxMail_time," & cbxMail_time.Checked & vbCrLf
@@ -199,7 +199,7 @@ Partial Public Class Form1
             str &= "nudSaveJpegNum," & nudSaveJpegNum.Value & vbCrLf
             str &= "nudSaveAviNum," & nudSaveAviNum.Value & vbCrLf
 
-            str &= "passWord_Setting," & passWord_Setting & vbCrLf
+            str &= "passWord_Setting," & If(csv, passWord_Setting, EncryptString(passWord_Setting, password_Conf)) & vbCrLf
 
             str &= "btnTimer_NoAction," & rbtnTimer_NoMail.Checked & vbCrLf
             str &= "rbtnMenu_Img," & rbtnMenu_ImgMail.Checked & vbCrLf

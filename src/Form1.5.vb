@@ -74,16 +74,18 @@ Partial Public Class Form1
                         Case "tbxMail_FromAddress"
                             tbxMail_FromAddress.Text = buf(1)
                         Case "tbxMailTitle"
-                            ' Only the mail title, the telop text and the menu image path are
-                            ' encrypted here; the other values are read as plain text. A plain
-                            ' value containing a comma is cut at the first comma, while Base64
-                            ' ciphertext never contains one.
+                            ' Only the mail title, the telop text, the menu image path and the
+                            ' passwords are encrypted here; the other values are read as plain
+                            ' text. A plain value containing a comma is cut at the first comma,
+                            ' while Base64 ciphertext never contains one.
                             str = DecryptString(buf(1), password_Conf)
                             tbxMailTitle.Text = str
                         Case "lbxMailImgSize"
                             lbxMailImgSize.SelectedIndex = Integer.Parse(buf(1))
                         Case "tbxMailPassWord"
-                            tbxMailPassWord.Text = buf(1)
+                            ' A password that does not decrypt is one saved in plain text before.
+                            str = DecryptString(buf(1), password_Conf)
+                            tbxMailPassWord.Text = If(str = "", buf(1), str)
                         Case "nudMailPort"
                             nudMailPort.Value = Integer.Parse(buf(1))
                         Case "tbxMail_SMTP"
@@ -122,7 +124,8 @@ Partial Public Class Form1
                         Case "tbxUserName_FTP"
                             tbxUserName_FTP.Text = buf(1)
                         Case "tbxPassWord_FTP"
-                            tbxPassWord_FTP.Text = buf(1)
+                            str = DecryptString(buf(1), password_Conf)
+                            tbxPassWord_FTP.Text = If(str = "", buf(1), str)
                         Case "tbxSaverFolder"
                             tbxSaverFolder.Text = buf(1)
                         Case "rbtnFTP_ActiveMode"
@@ -146,9 +149,9 @@ Partial Public Class Form1
                             nudFontSize.Value = Integer.Parse(buf(1))
                         Case "lbxFontColor"
                             lbxFontColor.SelectedIndex = Integer.Parse(buf(1))
-                        ' Kept exactly as stored, without decryption.
                         Case "passWord_Setting"
-                            passWord_Setting = buf(1)
+                            str = DecryptString(buf(1), password_Conf)
+                            passWord_Setting = If(str = "", buf(1), str)
 
                         ' Key names differ from control names here and on the next lines. The key
                         ' strings must match whatever was saved.
@@ -298,12 +301,12 @@ Partial Public Class Form1
                 End Select
             Next
             If newFlag Then
-                ' With no counted entries this is an empty array; the loop below does not run, and
-                ' infoColor_Org_Index stays 0.
+                ' With no counted entries this is an empty array, and infoColor_Org_Index stays 0.
+                ' The loop below reads every line, so Title and Original may come before the colours.
                 ReDim infoColor(numNew - 1)
                 infoColor_Org_Index = 0
                 numNew = 0
-                For num = 0 To infoColor.Length - 1
+                For num = 0 To BufStr.Length - 1
                     buf = Split(BufStr(num), ",")
                     Select Case buf(0)
                         Case "Title"
@@ -348,10 +351,11 @@ Partial Public Class Form1
 
         ' Overwrites the file. The content is Base64, so the Shift_JIS encoding does not change
         ' it.
-        Dim swr As New StreamWriter(path, False, Encoding.GetEncoding("Shift_Jis"))
+        Dim swr As StreamWriter = Nothing
         Dim sbrSave As New System.Text.StringBuilder
 
         Try
+            swr = New StreamWriter(path, False, Encoding.GetEncoding("Shift_Jis"))
 
             ' An empty input or a failed encryption writes an empty line and still returns True.
             sbrSave.Append(EncryptString(str, passWord))
@@ -361,6 +365,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
             '例外エラー
+            If swr IsNot Nothing Then swr.Dispose()
             Return False
         End Try
 

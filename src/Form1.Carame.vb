@@ -41,10 +41,19 @@ Partial Public Class Form1
         Dim img As System.Drawing.Bitmap
 
         ' The frame is cloned because AForge reuses the bitmap it raises NewFrame with. Both
-        ' picture boxes then show the same clone.
+        ' picture boxes then show the same clone, set on the UI thread, and the clone they showed
+        ' before is released. A frame that comes after the form is gone is dropped.
         img = CType(e.Frame.Clone, Bitmap)
-        Me.pbxImg3.Image = CType(img, Image)
-        Me.pbxImg2.Image = CType(img, Image)
+        Try
+            Me.BeginInvoke(Sub()
+                               Dim old As Image = Me.pbxImg3.Image
+                               Me.pbxImg3.Image = CType(img, Image)
+                               Me.pbxImg2.Image = CType(img, Image)
+                               If old IsNot Nothing Then old.Dispose()
+                           End Sub)
+        Catch ex As InvalidOperationException
+            img.Dispose()
+        End Try
 
     End Sub
 
@@ -160,7 +169,7 @@ Partial Public Class Form1
                 End If
 
             Else
-                ' If videoSource is Nothing, this throws and the empty Catch ignores the click.
+                ' If videoSource is Nothing, this throws into the Catch.
                 If videoSource.IsRunning = True Then
                     CloseVideoSource()
                     lblMes_mail.Text = "停止"
@@ -168,12 +177,17 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            ' The device did not start, or there is none to stop.
+            lblMes_mail.Text = "撮影失敗：" & ex.Message
+            btnTestCam.Text = "連続撮影テスト"
         End Try
     End Sub
 
     Private Sub btnSingleShot_Click(sender As Object, e As EventArgs) Handles btnSingleShot.Click
 
         If btnSingleShot.Text = "タイマー撮影テスト" Then
+            ' An interval of 0 (red label) starts no timer shot.
+            If nudIntervalCam.Value = 0 Then Return
             btnSingleShot.Text = "タイマー撮影中"
             currentExeMode.test = True
             ' The value is in seconds, e.g. 5 gives 5000 ms. Timer.Interval rejects 0, which is
@@ -351,9 +365,8 @@ Partial Public Class Form1
                                 infoBtn(i).backColNo = -1
 
                                 infoBtn(i).sound = dt(9)
-                                ' Only values greater than the item count are reset, so a sound
-                                ' equal to Items.Count is kept.
-                                If Me.lbxSoundAnswer.Items.Count < infoBtn(i).sound Then
+                                ' A sound that is no item of the list is reset.
+                                If Me.lbxSoundAnswer.Items.Count <= infoBtn(i).sound Or infoBtn(i).sound < 0 Then
                                     '音データが大きすぎる場合は
                                     infoBtn(i).sound = 0    '変更する
                                 Else

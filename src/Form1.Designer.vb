@@ -1776,6 +1776,7 @@ Partial Class Form1
         Me.pbxImg2.TabStop = False
         'OpenFileDialog1
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        Me.OpenFileDialog1.RestoreDirectory = True
         'btnNo19
         Me.btnNo19.Location = New System.Drawing.Point(251, 127)
         Me.btnNo19.Name = "btnNo19"

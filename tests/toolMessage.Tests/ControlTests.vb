@@ -73,6 +73,16 @@ Public Class ControlTests
             f.DispBtn(True, False, True)
             Assert.Equal(f.infoBtn(5).txt_Answer, f.btnNo6.Text)
             Assert.Equal(Color.FromArgb(128, 0, 0), f.btnNo6.BackColor)
+
+            Dim seen As Color
+            Dim probe As New Threading.Thread(Sub()
+                                                  Threading.Thread.Sleep(1000)
+                                                  seen = f.btnNo1.BackColor
+                                              End Sub)
+            probe.Start()
+            f.answerBtn(0)
+            probe.Join()
+            Assert.Equal(Color.FromArgb(128, 0, 0), seen)
         End Using
     End Sub
 
@@ -117,6 +127,21 @@ Public Class ControlTests
             f.nudSaveJpegNum.Value = 2
             Kiosk.Raise(f.Timer2, "OnTick")
             Assert.Equal({f.lblMes_cam.Text, "old1.jpg"}, Directory.GetFiles(Path.Combine(k.Dir, "img")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
+
+            ' Frames reach the picture boxes on the UI thread only, and the one before is released.
+            Dim shown As Image = f.pbxImg2.Image
+            Threading.Thread.Sleep(600)
+            Assert.Same(shown, f.pbxImg2.Image)
+            Dim limit As DateTime = Now.AddSeconds(5)
+            Do While f.pbxImg2.Image Is shown AndAlso Now < limit
+                Application.DoEvents()
+            Loop
+            Assert.NotSame(shown, f.pbxImg2.Image)
+            Assert.Throws(Of ArgumentException)(Function() shown.Width)
+
+            f.nudIntervalCam.Value = 0
+            Kiosk.Raise(f.btnSingleShot, "OnClick")
+            Assert.False(f.Timer2.Enabled)
         End Using
     End Sub
 
@@ -131,6 +156,11 @@ Public Class ControlTests
             f.lbxBtnBackCol.SelectedIndex = 1
             Assert.Equal(Color.FromArgb(0, 128, 0), f.tbxTxt_Btn.BackColor)
             Assert.Equal(Color.FromArgb(0, 64, 0), f.tbxText_Answer.BackColor)
+
+            Dim err As String = ""
+            Assert.True(f.loadColorData_expand("Title,t" & vbCrLf & "Original,True" & vbCrLf & "A,10,20,30" & vbCrLf & "B,40,50,60", err))
+            Assert.Equal({"A", "B"}, f.infoColor.Select(Function(c) c.Name))
+            Assert.Equal(CByte(&H60), f.infoColor(1).RGB.B)
         End Using
     End Sub
 

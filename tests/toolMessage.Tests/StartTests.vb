@@ -12,9 +12,46 @@ Public Class StartTests
             Assert.False(f.btnExeScreenSaver.Enabled Or f.btnExeBtnMatrix.Enabled Or f.btnSetting.Enabled)
 
             f.infoBtn(0).txt_Btn = "受付"
+            f.tbxPassWord_FTP.Text = "ftp-secret"
+            f.tbxMailPassWord.Text = "mail-secret"
+            f.passWord_Setting = "4321"
+            Dim conf As String = ""
+            f.saveMakeConf(conf, False)
+            Assert.DoesNotContain("-secret", conf)
+            Assert.DoesNotContain("passWord_Setting,4321", conf)
             f.Close()
             Assert.True(File.Exists(Path.Combine(k.Dir, "tm.conf")))
-            Assert.Equal("受付", k.Start().infoBtn(0).txt_Btn)
+            f = k.Start()
+            Assert.Equal("受付", f.infoBtn(0).txt_Btn)
+            Assert.Equal({"ftp-secret", "mail-secret", "4321"}, {f.tbxPassWord_FTP.Text, f.tbxMailPassWord.Text, f.passWord_Setting})
+            f.load_expand("tbxPassWord_FTP,saved-plain" & vbCrLf)
+            Assert.Equal("saved-plain", f.tbxPassWord_FTP.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartWithFewFontsLoadsSettings()
+        Using k As New Kiosk
+            Dim f As toolMessage.Form1 = k.Start()
+            f.cbxOutputBtnLog.Checked = True
+            f.lbxFont.SelectedIndex = 0
+            f.lbxFontBtn.SelectedIndex = 0
+            f.Close()
+            Dim log As String = Path.Combine(k.Dir, "FuzaiOk_Log.txt")
+            File.Delete(log)
+            ' fonts-noto-cjk's folder alone: fewer than 102 font families.
+            File.WriteAllText(Path.Combine(k.Dir, "fonts.conf"), "<fontconfig><dir>/usr/share/fonts/opentype/noto</dir><cachedir>" & k.Dir & "</cachedir></fontconfig>")
+            Dim psi As New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "toolMessage.exe")) With {.UseShellExecute = False, .WorkingDirectory = k.Dir}
+            psi.EnvironmentVariables("FONTCONFIG_FILE") = Path.Combine(k.Dir, "fonts.conf")
+            Using p As Process = Process.Start(psi)
+                Dim limit As DateTime = Now.AddSeconds(30)
+                Do Until File.Exists(log) OrElse Now > limit
+                    Threading.Thread.Sleep(200)
+                Loop
+                p.Kill()
+            End Using
+            ' The log, switched on in tm.conf, is written once the settings are loaded.
+            Assert.True(File.Exists(log))
         End Using
     End Sub
 
