@@ -39,7 +39,7 @@ Partial Public Class Form1
     Private Sub btnSettingBtn_Click(sender As Object, e As EventArgs) Handles btnSettingBtn.Click
 
         setBtnLocation(nudBtnMatricesX.Value, nudBtnMatricesY.Value)
-        infoBtn_Size = New Size(btnAria.size.Width * (1 - btnOffset * 2), btnAria.size.Height * (1 - btnOffset * 2))
+        infoBtn_Size = New Size(btnArea.size.Width * (1 - btnOffset * 2), btnArea.size.Height * (1 - btnOffset * 2))
 
         If rbtnMenuBackImg.Checked Then
             pbx_Back.BackgroundImage = Image.FromFile(infoMenu.pathBackImg)
@@ -171,7 +171,7 @@ Partial Public Class Form1
             str &= "tbxSaverFolder," & tbxSaverFolder.Text & vbCrLf
 
             str &= "rbtnFTP_ActiveMode," & rbtnFTP_ActiveMode.Checked & vbCrLf
-            str &= "rbtnTFP_PassiveMode," & rbtnTFP_PassiveMode.Checked & vbCrLf
+            str &= "rbtnTFP_PassiveMode," & rbtnFTP_PassiveMode.Checked & vbCrLf
             str &= "rbtnFTP_AsciiMode," & rbtnFTP_AsciiMode.Checked & vbCrLf
             str &= "rbtnFTP_BinaryMode," & rbtnFTP_BinaryMode.Checked & vbCrLf
 

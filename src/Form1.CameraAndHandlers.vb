@@ -70,7 +70,7 @@ Partial Public Class Form1
     End Sub
 
     '終了
-    Private Sub Timer1_Tick_1(sender As Object, e As EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Timer1 stops itself once stopSystem is set, and btnTestCam_Click clears that flag again.
         If stopSystem = True Then
             Timer1.Stop()
@@ -207,16 +207,16 @@ Partial Public Class Form1
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Dim pos As Point
 
-        pos = lblTelp.Location
+        pos = lblTelop.Location
         ' The label moves left 2 px per tick. Once it is fully past the left edge, it restarts at
         ' the right edge at a height between 0 and the form height minus the label height.
         pos.X -= 2
 
-        If pos.X + lblTelp.Size.Width < 0 Then
+        If pos.X + lblTelop.Size.Width < 0 Then
             pos.X = Me.Width
-            pos.Y = Me.intRnd(0, CInt(Me.Height - lblTelp.Height))
+            pos.Y = Me.intRnd(0, CInt(Me.Height - lblTelop.Height))
         End If
-        lblTelp.Location = pos
+        lblTelop.Location = pos
         ' The Sleep blocks the UI thread for 70 ms on every tick. DoEvents then lets pending input
         ' run.
         Threading.Thread.Sleep(70)
@@ -256,7 +256,7 @@ Partial Public Class Form1
 
     Private Sub btnExeBtnMatrix_Click(sender As Object, e As EventArgs) Handles btnExeBtnMatrix.Click
         setBtnLocation(nudBtnMatricesX.Value, nudBtnMatricesY.Value)
-        infoBtn_Size = New Size(btnAria.size.Width * (1 - btnOffset * 2), btnAria.size.Height * (1 - btnOffset * 2))
+        infoBtn_Size = New Size(btnArea.size.Width * (1 - btnOffset * 2), btnArea.size.Height * (1 - btnOffset * 2))
 
         Dim em As ExeMode
         em.exe_Btn = True
@@ -476,7 +476,7 @@ Partial Public Class Form1
     End Sub
 
     'サーバー側のフォルダー確認
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnCheckFolderFTP_Click(sender As Object, e As EventArgs) Handles btnCheckFolderFTP.Click
         Try
             Using res As WebResponse = ftpRequest("", WebRequestMethods.Ftp.ListDirectory).GetResponse(),
                   sr As New StreamReader(res.GetResponseStream())

@@ -134,8 +134,9 @@ Partial Public Class Form1
                             rbtnFTP_AsciiMode.Checked = CBool(buf(1))
                         Case "rbtnFTP_BinaryMode"
                             rbtnFTP_BinaryMode.Checked = CBool(buf(1))
+                        ' The key keeps the name that saved tm.conf files hold.
                         Case "rbtnTFP_PassiveMode"
-                            rbtnTFP_PassiveMode.Checked = CBool(buf(1))
+                            rbtnFTP_PassiveMode.Checked = CBool(buf(1))
 
 
                         Case "tbxTelop"
@@ -198,8 +199,8 @@ Partial Public Class Form1
             Return False
         Finally
             '表示の復元
-            lblTelp.AutoSize = True
-            lblTelp.Location = New Point(0, 0)
+            lblTelop.AutoSize = True
+            lblTelop.Location = New Point(0, 0)
         End Try
         ProgressBar1.Visible = False
         Return True

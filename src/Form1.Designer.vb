@@ -87,14 +87,14 @@ Partial Class Form1
         Me.gbxFTP = New System.Windows.Forms.GroupBox()
         Me.lblMes_FTP = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.rbtnTFP_PassiveMode = New System.Windows.Forms.RadioButton()
+        Me.rbtnFTP_PassiveMode = New System.Windows.Forms.RadioButton()
         Me.rbtnFTP_ActiveMode = New System.Windows.Forms.RadioButton()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.rbtnFTP_BinaryMode = New System.Windows.Forms.RadioButton()
         Me.rbtnFTP_AsciiMode = New System.Windows.Forms.RadioButton()
         Me.Label23 = New System.Windows.Forms.Label()
         Me.tbxSaverFolder = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnCheckFolderFTP = New System.Windows.Forms.Button()
         Me.btnSendFTP = New System.Windows.Forms.Button()
         Me.Label22 = New System.Windows.Forms.Label()
         Me.tbxPassWord_FTP = New System.Windows.Forms.TextBox()
@@ -182,7 +182,7 @@ Partial Class Form1
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.pbxImg = New System.Windows.Forms.PictureBox()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
-        Me.lblTelp = New System.Windows.Forms.Label()
+        Me.lblTelop = New System.Windows.Forms.Label()
         Me.pbxImg1 = New System.Windows.Forms.PictureBox()
         Me.pbxImg2 = New System.Windows.Forms.PictureBox()
         Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
@@ -981,7 +981,7 @@ Partial Class Form1
         Me.gbxFTP.Controls.Add(Me.GroupBox2)
         Me.gbxFTP.Controls.Add(Me.Label23)
         Me.gbxFTP.Controls.Add(Me.tbxSaverFolder)
-        Me.gbxFTP.Controls.Add(Me.Button1)
+        Me.gbxFTP.Controls.Add(Me.btnCheckFolderFTP)
         Me.gbxFTP.Controls.Add(Me.btnSendFTP)
         Me.gbxFTP.Controls.Add(Me.Label22)
         Me.gbxFTP.Controls.Add(Me.tbxPassWord_FTP)
@@ -1003,22 +1003,22 @@ Partial Class Form1
         Me.lblMes_FTP.TabIndex = 76
         Me.lblMes_FTP.Text = "mes"
         'GroupBox3
-        Me.GroupBox3.Controls.Add(Me.rbtnTFP_PassiveMode)
+        Me.GroupBox3.Controls.Add(Me.rbtnFTP_PassiveMode)
         Me.GroupBox3.Controls.Add(Me.rbtnFTP_ActiveMode)
         Me.GroupBox3.Location = New System.Drawing.Point(96, 124)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(211, 38)
         Me.GroupBox3.TabIndex = 75
         Me.GroupBox3.TabStop = False
-        'rbtnTFP_PassiveMode
-        Me.rbtnTFP_PassiveMode.AutoSize = True
-        Me.rbtnTFP_PassiveMode.Location = New System.Drawing.Point(11, 12)
-        Me.rbtnTFP_PassiveMode.Name = "rbtnTFP_PassiveMode"
-        Me.rbtnTFP_PassiveMode.Size = New System.Drawing.Size(94, 16)
-        Me.rbtnTFP_PassiveMode.TabIndex = 72
-        Me.rbtnTFP_PassiveMode.TabStop = True
-        Me.rbtnTFP_PassiveMode.Text = "Passive Mode"
-        Me.rbtnTFP_PassiveMode.UseVisualStyleBackColor = True
+        'rbtnFTP_PassiveMode
+        Me.rbtnFTP_PassiveMode.AutoSize = True
+        Me.rbtnFTP_PassiveMode.Location = New System.Drawing.Point(11, 12)
+        Me.rbtnFTP_PassiveMode.Name = "rbtnFTP_PassiveMode"
+        Me.rbtnFTP_PassiveMode.Size = New System.Drawing.Size(94, 16)
+        Me.rbtnFTP_PassiveMode.TabIndex = 72
+        Me.rbtnFTP_PassiveMode.TabStop = True
+        Me.rbtnFTP_PassiveMode.Text = "Passive Mode"
+        Me.rbtnFTP_PassiveMode.UseVisualStyleBackColor = True
         'rbtnFTP_ActiveMode
         Me.rbtnFTP_ActiveMode.AutoSize = True
         Me.rbtnFTP_ActiveMode.Location = New System.Drawing.Point(108, 13)
@@ -1067,14 +1067,14 @@ Partial Class Form1
         Me.tbxSaverFolder.Size = New System.Drawing.Size(235, 19)
         Me.tbxSaverFolder.TabIndex = 70
         Me.tbxSaverFolder.Text = "***"
-        'Button1
-        Me.Button1.BackColor = System.Drawing.SystemColors.ActiveBorder
-        Me.Button1.Location = New System.Drawing.Point(95, 193)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(131, 34)
-        Me.Button1.TabIndex = 69
-        Me.Button1.Text = "サーバー側のフォルダー確認"
-        Me.Button1.UseVisualStyleBackColor = False
+        'btnCheckFolderFTP
+        Me.btnCheckFolderFTP.BackColor = System.Drawing.SystemColors.ActiveBorder
+        Me.btnCheckFolderFTP.Location = New System.Drawing.Point(95, 193)
+        Me.btnCheckFolderFTP.Name = "btnCheckFolderFTP"
+        Me.btnCheckFolderFTP.Size = New System.Drawing.Size(131, 34)
+        Me.btnCheckFolderFTP.TabIndex = 69
+        Me.btnCheckFolderFTP.Text = "サーバー側のフォルダー確認"
+        Me.btnCheckFolderFTP.UseVisualStyleBackColor = False
         'btnSendFTP
         Me.btnSendFTP.BackColor = System.Drawing.SystemColors.ActiveBorder
         Me.btnSendFTP.Location = New System.Drawing.Point(251, 193)
@@ -1755,13 +1755,13 @@ Partial Class Form1
         Me.pbxImg.Size = New System.Drawing.Size(99, 32)
         Me.pbxImg.TabIndex = 64
         Me.pbxImg.TabStop = False
-        'lblTelp
-        Me.lblTelp.AutoSize = True
-        Me.lblTelp.Location = New System.Drawing.Point(503, 136)
-        Me.lblTelp.Name = "lblTelp"
-        Me.lblTelp.Size = New System.Drawing.Size(39, 12)
-        Me.lblTelp.TabIndex = 76
-        Me.lblTelp.Text = "テロップ"
+        'lblTelop
+        Me.lblTelop.AutoSize = True
+        Me.lblTelop.Location = New System.Drawing.Point(503, 136)
+        Me.lblTelop.Name = "lblTelop"
+        Me.lblTelop.Size = New System.Drawing.Size(39, 12)
+        Me.lblTelop.TabIndex = 76
+        Me.lblTelop.Text = "テロップ"
         'pbxImg1
         Me.pbxImg1.Location = New System.Drawing.Point(1247, 33)
         Me.pbxImg1.Name = "pbxImg1"
@@ -2390,7 +2390,7 @@ Partial Class Form1
         Me.Controls.Add(Me.pbxImg2)
         Me.Controls.Add(Me.pbxImg1)
         Me.Controls.Add(Me.gbxSettingMain)
-        Me.Controls.Add(Me.lblTelp)
+        Me.Controls.Add(Me.lblTelop)
         Me.Controls.Add(Me.btnDispAnswer)
         Me.Controls.Add(Me.btnDispWait)
         Me.Controls.Add(Me.btnEntryEnd)

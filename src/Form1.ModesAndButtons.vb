@@ -56,7 +56,7 @@ Partial Public Class Form1
             Me.btnDispWait.Location = locationGbx.DispOff
             Me.btnDispAnswer.Location = locationGbx.DispOff
             Me.btnEntryEnd.Location = locationGbx.DispOff
-            Me.lblTelp.Location = locationGbx.DispOff
+            Me.lblTelop.Location = locationGbx.DispOff
 
             '設定画面
             Me.gbxMain.Location = locationGbx.DispOff

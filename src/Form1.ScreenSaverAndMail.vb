@@ -35,13 +35,13 @@ Partial Public Class Form1
 
         'テロップ
         Dim style As FontStyle() = {FontStyle.Regular, FontStyle.Bold, FontStyle.Italic, FontStyle.Bold Or FontStyle.Italic}
-        lblTelp.AutoSize = True
-        lblTelp.Text = tbxTelop.Text
-        lblTelp.Font = New Font(listFont(lbxFont.SelectedIndex), nudFontSize.Value, style(lbxStyle.SelectedIndex))
-        lblTelp.ForeColor = paletteColor(lbxFontColor.SelectedIndex, 1)
-        lblTelp.Location = New Point(Me.Width, intRnd(0, Me.Height - lblTelp.Height))
-        lblTelp.Visible = True
-        lblTelp.BringToFront()
+        lblTelop.AutoSize = True
+        lblTelop.Text = tbxTelop.Text
+        lblTelop.Font = New Font(listFont(lbxFont.SelectedIndex), nudFontSize.Value, style(lbxStyle.SelectedIndex))
+        lblTelop.ForeColor = paletteColor(lbxFontColor.SelectedIndex, 1)
+        lblTelop.Location = New Point(Me.Width, intRnd(0, Me.Height - lblTelop.Height))
+        lblTelop.Visible = True
+        lblTelop.BringToFront()
 
     End Sub
 
@@ -127,7 +127,7 @@ Partial Public Class Form1
         Dim req As FtpWebRequest = CType(WebRequest.Create(uri & fileName), FtpWebRequest)
         req.Credentials = New NetworkCredential(infoFTP.UserName, infoFTP.PassWord)
         req.Method = method
-        req.UsePassive = rbtnTFP_PassiveMode.Checked
+        req.UsePassive = rbtnFTP_PassiveMode.Checked
         req.UseBinary = rbtnFTP_BinaryMode.Checked
         Return req
     End Function

@@ -81,20 +81,20 @@ Partial Public Class Form1
         '==============================================================
         ' 標題
         '==============================================================
-        lblTelp.Size = New Size(Me.Size.Width + 150, Me.Size.Height + 20)
-        lblTelp.AutoSize = False
-        lblTelp.Location = New Point(0, 0)
-        lblTelp.BackColor = Color.LightSteelBlue
-        lblTelp.Font = New Font("Arial", 35, FontStyle.Bold)
+        lblTelop.Size = New Size(Me.Size.Width + 150, Me.Size.Height + 20)
+        lblTelop.AutoSize = False
+        lblTelop.Location = New Point(0, 0)
+        lblTelop.BackColor = Color.LightSteelBlue
+        lblTelop.Font = New Font("Arial", 35, FontStyle.Bold)
 
-        lblTelp.Text = vbCrLf & "<起動中>　しばらくお待ちください。" _
+        lblTelop.Text = vbCrLf & "<起動中>　しばらくお待ちください。" _
                          & vbCrLf _
                          & vbCrLf _
                          & vbCrLf
 
-        lblTelp.Visible = True
+        lblTelop.Visible = True
 
-        lblTelp.BringToFront()
+        lblTelop.BringToFront()
 
 
         '==================================================================================================
@@ -107,7 +107,7 @@ Partial Public Class Form1
         ProgressBar1.Size = New Size(380, 30)
 
         ' This places the bar 50 pixels above the bottom of the start-up label.
-        ProgressBar1.Location = New Point(150, lblTelp.Height - ProgressBar1.Height - 50)
+        ProgressBar1.Location = New Point(150, lblTelop.Height - ProgressBar1.Height - 50)
 
         ProgressBar1.BringToFront()
 
@@ -252,7 +252,7 @@ Partial Public Class Form1
                 rbtnMenu_ImgMail.Checked = True
 
                 '画面サイズ取得
-                Dim scnHeigth As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
+                Dim scnHeight As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
                 Dim scnWidth As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
 
                 'Gbx座標設定
@@ -261,7 +261,7 @@ Partial Public Class Form1
                 ' clearing Visible.
                 locationGbx.DispOff = New Point(scnWidth * 2, 0)
 
-                pbx_Back.Size = New Drawing.Size(scnWidth, scnHeigth)
+                pbx_Back.Size = New Drawing.Size(scnWidth, scnHeight)
                 pbx_Back.Location = locationGbx.DispOn
                 pbx_Back.SendToBack()
 
@@ -470,7 +470,7 @@ Partial Public Class Form1
 
                 'FTP
                 rbtnFTP_BinaryMode.Checked = True
-                rbtnTFP_PassiveMode.Checked = True
+                rbtnFTP_PassiveMode.Checked = True
 
                 tbxPassWord_FTP.PasswordChar = "*"
                 tbxPassWord_FTP.Text = "123"
@@ -570,10 +570,10 @@ Partial Public Class Form1
                 '各種要素配置
                 setBtnLocation(nudBtnMatricesX.Value, nudBtnMatricesY.Value)
 
-                ' This must follow setBtnLocation, because it shrinks the btnAria cell just
+                ' This must follow setBtnLocation, because it shrinks the btnArea cell just
                 ' computed by btnOffset on each side. For example, a 432-wide cell with btnOffset
                 ' 0.05 gives a button about 389 wide.
-                infoBtn_Size = New Size(btnAria.size.Width * (1.0F - (btnOffset * 2)), btnAria.size.Height * (1.0F - (btnOffset * 2)))
+                infoBtn_Size = New Size(btnArea.size.Width * (1.0F - (btnOffset * 2)), btnArea.size.Height * (1.0F - (btnOffset * 2)))
 
 
                 '初期ボタン色設定
@@ -702,25 +702,25 @@ Partial Public Class Form1
     '==============================================================================================================
     Sub setBtnLocation(numX As Int16, numY As Int16)
 
-        ' A zero count would divide by zero below. Returning here leaves btnAria and every button
+        ' A zero count would divide by zero below. Returning here leaves btnArea and every button
         ' position as they were.
         If numX = 0 Or numY = 0 Then
             Return
         End If
 
-        Dim scnHeigth As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
+        Dim scnHeight As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
         Dim scnWidth As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
 
-        'Aria
+        'Area
         Try
             ' The cell size is worked out in two steps. First comes the usable area inside
             ' formOffset on each side, then that area is split by the column and row counts. For
             ' example, a 1920-wide screen with formOffset 0.05 gives an area 1728 wide, and 4
             ' columns give cells 432 wide.
-            btnAria.size = New Size(scnWidth * (1.0F - (formOffset * 2)), scnHeigth * (1.0F - (formOffset * 2)))
+            btnArea.size = New Size(scnWidth * (1.0F - (formOffset * 2)), scnHeight * (1.0F - (formOffset * 2)))
 
             'Btn
-            btnAria.size = New Size(btnAria.size.Width / numX, btnAria.size.Height / numY)
+            btnArea.size = New Size(btnArea.size.Width / numX, btnArea.size.Height / numY)
 
         Catch ex As Exception
 
@@ -739,7 +739,7 @@ Partial Public Class Form1
             ' overflow ends in the empty Catch and leaves the later positions unchanged.
             For cntX = 0 To numX - 1
                 For cntY = 0 To numY - 1
-                    infoBtn(cntBtn).info.location = New Point(btnAria.size.Width * cntX + (scnWidth * formOffset + btnAria.size.Width * btnOffset), btnAria.size.Height * cntY + (scnHeigth * formOffset + btnAria.size.Height * btnOffset))
+                    infoBtn(cntBtn).info.location = New Point(btnArea.size.Width * cntX + (scnWidth * formOffset + btnArea.size.Width * btnOffset), btnArea.size.Height * cntY + (scnHeight * formOffset + btnArea.size.Height * btnOffset))
                     cntBtn += 1
 
                 Next
@@ -768,7 +768,7 @@ Partial Public Class Form1
 
             ' With a zero cell size, positions and texts are left as they were, but visibility is
             ' still updated below.
-            If Disp And 0 < btnAria.size.Width And 0 < btnAria.size.Height Then
+            If Disp And 0 < btnArea.size.Width And 0 < btnArea.size.Height Then
 
                 If exeMode_wait Then
                     For cntBtn = 0 To nudBtnMatricesX.Value * nudBtnMatricesY.Value - 1

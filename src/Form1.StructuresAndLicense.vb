@@ -19,7 +19,7 @@ Partial Public Class Form1
     End Structure
 
 #Region "共通コントロール"
-    Public Structure _infoColtrol
+    Public Structure _infoControl
         Public location As Point
         Public size As Size
     End Structure
@@ -79,7 +79,7 @@ Partial Public Class Form1
         ''' <summary>静止画</summary>
         Public getPicture As Boolean
         ''' <summary>録画</summary>
-        Public getMovi As Boolean
+        Public getMovie As Boolean
         ''' <summary>メール</summary>
         Public sendmail As Boolean
         ''' <summary>実行ファイル</summary>
@@ -145,7 +145,7 @@ Partial Public Class Form1
         Public title As String
 
         ''' <summary>ボタンの座標情報・サイズ</summary>
-        Public info As _infoColtrol
+        Public info As _infoControl
 
         ''' <summary>通常時のテキスト</summary>
         Public txt_Btn As String

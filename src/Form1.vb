@@ -22,7 +22,7 @@ Partial Public Class Form1
     Public currentExeMode As ExeMode            '実行モード
     Private btnOffset As Single  'ボタンの実行サイズ
     Private formOffset As Single 'フォームの実行サイズ
-    Private btnAria As _infoColtrol
+    Private btnArea As _infoControl
     ''' <summary>
     ''' Short holds -32768 to 32767, which covers any index into the NUM_BTN buttons.
     ''' </summary>
@@ -109,7 +109,7 @@ Partial Public Class Form1
     Friend WithEvents lbxFont As System.Windows.Forms.ListBox
     Friend WithEvents nudFontSize As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbxStyle As System.Windows.Forms.ListBox
-    Friend WithEvents lblTelp As System.Windows.Forms.Label
+    Friend WithEvents lblTelop As System.Windows.Forms.Label
     Friend WithEvents gbxSettingMain As System.Windows.Forms.GroupBox
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
@@ -138,14 +138,14 @@ Partial Public Class Form1
     Friend WithEvents tbxMail_ToAddress As System.Windows.Forms.TextBox
     Friend WithEvents gbxFTP As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents rbtnTFP_PassiveMode As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtnFTP_PassiveMode As System.Windows.Forms.RadioButton
     Friend WithEvents rbtnFTP_ActiveMode As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents rbtnFTP_BinaryMode As System.Windows.Forms.RadioButton
     Friend WithEvents rbtnFTP_AsciiMode As System.Windows.Forms.RadioButton
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents tbxSaverFolder As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnCheckFolderFTP As System.Windows.Forms.Button
     Friend WithEvents btnSendFTP As System.Windows.Forms.Button
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents tbxPassWord_FTP As System.Windows.Forms.TextBox

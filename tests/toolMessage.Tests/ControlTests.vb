@@ -110,11 +110,11 @@ Public Class ControlTests
             Dim uploaded As String = Path.GetFileName(Directory.GetFiles(folder).Single())
             Assert.Contains(uploaded, f.lblMes_FTP.Text)
 
-            Kiosk.Raise(f.Button1, "OnClick")
+            Kiosk.Raise(f.btnCheckFolderFTP, "OnClick")
             Assert.Contains(k.Messages, Function(m) m.Contains(uploaded))
 
             f.tbxSaverFolder.Text = "missing"
-            Kiosk.Raise(f.Button1, "OnClick")
+            Kiosk.Raise(f.btnCheckFolderFTP, "OnClick")
             Assert.StartsWith("フォルダー確認失敗", f.lblMes_FTP.Text)
         End Using
     End Sub

@@ -65,8 +65,8 @@ Public Class StartTests
 
             Assert.True(f.pbxImg.Visible)
             Assert.Equal(New Size(320, 240), f.pbxImg.Image.Size)
-            Assert.Equal("ようこそ", f.lblTelp.Text)
-            Assert.Equal(Color.FromArgb(0, 0, 255), f.lblTelp.ForeColor)
+            Assert.Equal("ようこそ", f.lblTelop.Text)
+            Assert.Equal(Color.FromArgb(0, 0, 255), f.lblTelop.ForeColor)
         End Using
     End Sub
 
