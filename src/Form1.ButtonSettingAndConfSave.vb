@@ -9,8 +9,9 @@ Partial Public Class Form1
     Public Sub answerBtn(ByVal btnNo As Short)
 
 
-        Dim ansingCol As Color = infoBtn(btnNo).backCol
-        Dim ansCol As Color = Color.FromArgb(ansingCol.R / 2, ansingCol.G / 2, ansingCol.B / 2)
+        Dim ansCol As Color = Color.FromArgb(infoBtn(btnNo).backCol.R * offset_backCol_Answer,
+                                             infoBtn(btnNo).backCol.G * offset_backCol_Answer,
+                                             infoBtn(btnNo).backCol.B * offset_backCol_Answer)
 
         Select Case infoBtn(btnNo).sound
             Case 1
@@ -73,7 +74,7 @@ Partial Public Class Form1
                     fnt = New Font(listFont(lbxFontBtn.SelectedIndex), nudFontSizeBtn.Value, FontStyle.Bold Or FontStyle.Italic)
             End Select
 
-            For i As Short = 0 To 99
+            For i As Short = 0 To NUM_BTN - 1
                 btnMenu(i).Font = fnt
             Next
 

@@ -47,8 +47,8 @@ Partial Public Class Form1
         Try
             Me.BeginInvoke(Sub()
                                Dim old As Image = Me.pbxImg3.Image
-                               Me.pbxImg3.Image = CType(img, Image)
-                               Me.pbxImg2.Image = CType(img, Image)
+                               Me.pbxImg3.Image = img
+                               Me.pbxImg2.Image = img
                                If old IsNot Nothing Then old.Dispose()
                            End Sub)
         Catch ex As InvalidOperationException
@@ -214,7 +214,7 @@ Partial Public Class Form1
 
         If pos.X + lblTelop.Size.Width < 0 Then
             pos.X = Me.Width
-            pos.Y = Me.intRnd(0, CInt(Me.Height - lblTelop.Height))
+            pos.Y = Me.intRnd(0, Me.Height - lblTelop.Height)
         End If
         lblTelop.Location = pos
         ' The Sleep blocks the UI thread for 70 ms on every tick. DoEvents then lets pending input
@@ -325,7 +325,6 @@ Partial Public Class Form1
 
         Dim i As Int16
         Dim idx As Int16
-        Dim jj As Int16 = 0
 
 
         '設定読み込みのときは、メールアドレスの入力は選択できなくする
@@ -369,8 +368,6 @@ Partial Public Class Form1
                                 If Me.lbxSoundAnswer.Items.Count <= infoBtn(i).sound Or infoBtn(i).sound < 0 Then
                                     '音データが大きすぎる場合は
                                     infoBtn(i).sound = 0    '変更する
-                                Else
-                                    jj += 1
                                 End If
                                 ' Exactly ten fields means the row has no mail column.
                                 If dt.Length = 10 Then

@@ -78,8 +78,7 @@ Partial Public Class Form1
                             ' passwords are encrypted here; the other values are read as plain
                             ' text. A plain value containing a comma is cut at the first comma,
                             ' while Base64 ciphertext never contains one.
-                            str = DecryptString(buf(1), password_Conf)
-                            tbxMailTitle.Text = str
+                            tbxMailTitle.Text = DecryptString(buf(1), password_Conf)
                         Case "lbxMailImgSize"
                             lbxMailImgSize.SelectedIndex = Integer.Parse(buf(1))
                         Case "tbxMailPassWord"
@@ -140,8 +139,7 @@ Partial Public Class Form1
 
 
                         Case "tbxTelop"
-                            str = DecryptString(buf(1), password_Conf)
-                            tbxTelop.Text = str
+                            tbxTelop.Text = DecryptString(buf(1), password_Conf)
                         Case "lbxFont"
                             lbxFont.SelectedIndex = Integer.Parse(buf(1))
                         Case "lbxStyle"
@@ -241,17 +239,12 @@ Partial Public Class Form1
             Else
                 infoBtn(Index).textCol = Color.FromArgb(Integer.Parse(buf(16)), Integer.Parse(buf(17)), Integer.Parse(buf(18)))
             End If
-            Dim str As String
             ' A failed decryption yields "" rather than an error, so a wrong password blanks these
             ' texts.
-            str = DecryptString(buf(9), password_Conf)
-            infoBtn(Index).title = str
-            str = DecryptString(buf(10), password_Conf)
-            infoBtn(Index).txt_Answer = str
-            str = DecryptString(buf(11), password_Conf)
-            infoBtn(Index).txt_Btn = str
-            str = DecryptString(buf(12), password_Conf)
-            infoBtn(Index).mailAddress = str
+            infoBtn(Index).title = DecryptString(buf(9), password_Conf)
+            infoBtn(Index).txt_Answer = DecryptString(buf(10), password_Conf)
+            infoBtn(Index).txt_Btn = DecryptString(buf(11), password_Conf)
+            infoBtn(Index).mailAddress = DecryptString(buf(12), password_Conf)
         Catch ex As Exception
             Return False
         End Try
@@ -295,8 +288,6 @@ Partial Public Class Form1
                         If 3 < buf.Length Then
                             If "" <> buf(2) Then
                                 numNew += 1
-                            Else
-                                numNew += 0
                             End If
                         End If
                 End Select

@@ -858,7 +858,6 @@ Partial Public Class Form1
                 outLog(path:=pathLog, str:=infoBtn(btnNo).txt_Btn)
 
 
-                Dim i As Integer = 0
                 Dim jikan As System.TimeSpan
 
                 ' Busy-waits while pumping messages until the time since jikanStart passes ansSec
@@ -867,7 +866,6 @@ Partial Public Class Form1
                 ' send, the loop runs about 2 s more. Presses arriving meanwhile hit the busy
                 ' guard and are dropped.
                 Do
-                    i += 1
                     Application.DoEvents()
                     jikan = Now - jikanStart
                 Loop Until jikan.Ticks / 10 ^ 4 > ansSec
@@ -1086,8 +1084,6 @@ Partial Public Class Form1
         ' The new Value must lie within the control's Minimum and Maximum, or the assignment
         ' throws.
         If infoBtn.Length < nudBtnMatricesX.Value * nudBtnMatricesY.Value Then
-            nudBtnMatricesX.Value = infoBtn.Length / nudBtnMatricesY.Value - 0.5
-            nudBtnMatricesX.Value = infoBtn.Length / nudBtnMatricesY.Value - 0.5
             nudBtnMatricesX.Value = infoBtn.Length / nudBtnMatricesY.Value - 0.5
         End If
 

@@ -5,10 +5,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
 Imports Microsoft.VisualBasic
 Imports System.Xml.Serialization
 Imports System.Threading
-Imports System.Runtime.InteropServices.Marshal
-Imports System.Threading.Timer
 Imports System.Net.Mail
-Imports System.Drawing.Font
 Imports System.IO
 Imports System.Net
 Imports AForge.Video

@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Drawing.Imaging
 Imports System.Security.Cryptography
-Imports toolMessage.Form1
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -303,7 +302,6 @@ Partial Public Class Form1
                     '省略時はすべて
                     Dim files As String() = System.IO.Directory.GetFiles(pathCsv, "*.jpg")
 
-                    ReDim imgList(files.Length - 1)
                     imgList = files
 
 
@@ -760,8 +758,6 @@ Partial Public Class Form1
             MsgBox("DispBtn 設定エラー")
         End If
 
-        Dim Size_btn As Drawing.Size = infoBtn_Size
-
         Try
 
             Dim cntBtn As Int16
@@ -774,7 +770,7 @@ Partial Public Class Form1
                     For cntBtn = 0 To nudBtnMatricesX.Value * nudBtnMatricesY.Value - 1
 
                         btnMenu(cntBtn).Location = infoBtn(cntBtn).info.location
-                        btnMenu(cntBtn).Size = Size_btn
+                        btnMenu(cntBtn).Size = infoBtn_Size
 
                         btnMenu(cntBtn).ForeColor = infoBtn(cntBtn).textCol
                         btnMenu(cntBtn).Text = infoBtn(cntBtn).txt_Btn
@@ -786,7 +782,7 @@ Partial Public Class Form1
                     For cntBtn = 0 To nudBtnMatricesX.Value * nudBtnMatricesY.Value - 1
 
                         btnMenu(cntBtn).Location = infoBtn(cntBtn).info.location
-                        btnMenu(cntBtn).Size = Size_btn
+                        btnMenu(cntBtn).Size = infoBtn_Size
 
                         btnMenu(cntBtn).ForeColor = infoBtn(cntBtn).textCol
                         btnMenu(cntBtn).Text = infoBtn(cntBtn).txt_Answer
@@ -809,7 +805,7 @@ Partial Public Class Form1
             If Disp Then
                 ' On leaving this loop cntBtn equals X×Y, so the hiding loop below starts at the
                 ' first unused button. When Disp is False, cntBtn stays 0 and all 100 buttons are
-                ' hidden. The hiding loop runs to index 99, so btnMenu needs 100 entries; a
+                ' hidden. The hiding loop runs to the last of the NUM_BTN buttons, so btnMenu needs them all; a
                 ' shorter array throws into the empty Catch.
                 For cntBtn = 0 To nudBtnMatricesX.Value * nudBtnMatricesY.Value - 1
 
@@ -820,7 +816,7 @@ Partial Public Class Form1
             End If
 
             '不可視
-            For cntBtn = cntBtn To 99
+            For cntBtn = cntBtn To NUM_BTN - 1
                 btnMenu(cntBtn).Visible = False
 
             Next
