@@ -1,6 +1,6 @@
 Imports toolMessage
 
-''' <summary>The controls of the main menu and the settings screen: issue 3.</summary>
+''' <summary>The controls of the main menu and the settings screen.</summary>
 Public Class ControlTests
 
     <Fact>

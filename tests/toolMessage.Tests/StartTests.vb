@@ -1,4 +1,4 @@
-''' <summary>Build, start and the jobs behind the start: issue 2.</summary>
+''' <summary>Build, start and the jobs behind the start.</summary>
 Public Class StartTests
 
     <Fact>
